@@ -1,15 +1,20 @@
 #!/usr/bin/env bash
-# The lab portal on this machine: ./portal.sh start builds it and starts PostgreSQL, the schema,
-# fastcgi-mono-server4 and nginx on 127.0.0.1:8080; ./portal.sh test does that and runs the tests;
-# ./portal.sh stop stops the site.
+# The lab portal on this machine: ./portal.sh install installs the Debian packages it runs on;
+# ./portal.sh start builds it and starts PostgreSQL, the schema, fastcgi-mono-server4 and nginx on
+# 127.0.0.1:8080; ./portal.sh test does that and runs the tests; ./portal.sh stop stops the site.
 set -euo pipefail
 cd "$(dirname "$0")"
 ROOT=$PWD RUN=/tmp/labportal URL=http://127.0.0.1:8080/LP/LPLogin.aspx
 
+install() {
+    apt-get update -qq
+    DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete mono-fastcgi-server4 nginx-light postgresql-15 curl >/dev/null
+}
+
 stop() {
-    [ -f $RUN/nginx.pid ] && nginx -p $RUN/ -c $ROOT/nginx.conf -s quit 2>/dev/null || true
-    [ -f $RUN/fastcgi.pid ] && kill "$(cat $RUN/fastcgi.pid)" 2>/dev/null || true
-    rm -f $RUN/*.pid
+    pkill -f "nginx -p $RUN/" || true
+    pkill -f fastcgi-mono-server4 || true
+    while pgrep -f "fastcgi-mono-server4|nginx -p $RUN/" >/dev/null; do sleep 0.5; done
 }
 
 start() {
@@ -20,8 +25,7 @@ start() {
     PGPASSWORD=labportal PGOPTIONS="-c client_min_messages=warning" psql -h 127.0.0.1 -U labportal -d labportal -q -f db/schema.sql
     stop
     mkdir -p $RUN
-    MONO_IOMAP=all nohup fastcgi-mono-server4 /applications=/:$ROOT/site /socket=tcp:127.0.0.1:9000 >$RUN/fastcgi.log 2>&1 &
-    echo $! >$RUN/fastcgi.pid
+    nohup fastcgi-mono-server4 /applications=/:$ROOT/site /socket=tcp:127.0.0.1:9000 >$RUN/fastcgi.log 2>&1 &
     nginx -p $RUN/ -c $ROOT/nginx.conf
     for _ in $(seq 60); do
         curl -sf -o /dev/null $URL && { echo "Lab portal: $URL"; return; }
@@ -32,8 +36,9 @@ start() {
 }
 
 case "${1:-}" in
+    install) install ;;
     start) start ;;
     stop) stop ;;
     test) start && dotnet test tests/LabPortal.Tests ;;
-    *) echo "usage: $0 start|test|stop" >&2; exit 2 ;;
+    *) echo "usage: $0 install|start|test|stop" >&2; exit 2 ;;
 esac
