@@ -46,11 +46,18 @@ Public Class PortalTests
         Return PostBack(client, Site & "LPLogin.aspx", New Dictionary(Of String, String) From {{"txtUserCode", code}, {"txtPassword", password}, {"btnLogin", "Sign in"}})
     End Function
 
+    ''' <summary>A client signed in as a new user of type ADM.</summary>
+    Private Shared Function SignedInClient(ByVal code As String) As HttpClient
+        AddUser(code, "ADM")
+        Dim client = NewClient()
+        SignIn(client, code, "pw1")
+        Return client
+    End Function
+
     <Fact>
     Public Sub SignedInUserGetsTheFrame()
-        AddUser("t-frame", "ADM")
-        Dim client = NewClient()
-        Dim page = SignIn(client, "t-frame", "pw1")
+        Dim client = SignedInClient("t-frame")
+        Dim page = client.GetStringAsync(Site & "LPDashboard.aspx").Result
         Assert.Contains("<img src=""../Img/ProductLogo.png""", page)
         Assert.Contains(">Test Hospital</font>", page)
         Assert.Contains(">1 Lab Street  </font>", page)
@@ -93,9 +100,7 @@ Public Class PortalTests
 
     <Fact>
     Public Sub DatabaseErrorIsLoggedAndThePageStillOpens()
-        AddUser("t-log", "ADM")
-        Dim client = NewClient()
-        SignIn(client, "t-log", "pw1")
+        Dim client = SignedInClient("t-log")
         Dim logFile = Path.Combine(Root, "site/App_Data/LabPortal.log")
         Dim before = If(File.Exists(logFile), New FileInfo(logFile).Length, 0)
         Sql("REVOKE SELECT ON RH_HOSPITAL FROM CURRENT_USER")
@@ -111,9 +116,7 @@ Public Class PortalTests
 
     <Fact>
     Public Sub ChangedPasswordIsSavedAndTakesOverSignIn()
-        AddUser("t-pass", "ADM")
-        Dim client = NewClient()
-        SignIn(client, "t-pass", "pw1")
+        Dim client = SignedInClient("t-pass")
         Dim page = PostBack(client, Site & "LPDashboard.aspx", New Dictionary(Of String, String) From {
             {"__EVENTTARGET", "ctl00$btnSavePass"}, {"ctl00$txtOldPass", "pw1"}, {"ctl00$txtNewPass", "pw2"}, {"ctl00$txtReNewPass", "pw2"}})
         Assert.Contains("ShowError('Info','Password Changed Successfully');", page)
