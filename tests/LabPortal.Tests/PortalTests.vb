@@ -11,9 +11,10 @@ Public Class PortalTests
     Private Const Site = "http://127.0.0.1:8080/LP/"
     Private Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../.."))
 
+    Private Shared ReadOnly Connection As String = XDocument.Load(Path.Combine(Root, "site/Web.config")).Descendants("add").First().Attribute("connectionString").Value
+
     Private Shared Sub Sql(ByVal text As String, ByVal ParamArray values() As Object)
-        Dim connection = XDocument.Load(Path.Combine(Root, "site/Web.config")).Descendants("add").First().Attribute("connectionString").Value
-        Using con As New NpgsqlConnection(connection), cmd As New NpgsqlCommand(text, con)
+        Using con As New NpgsqlConnection(Connection), cmd As New NpgsqlCommand(text, con)
             For i = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("p" & i, If(values(i), DBNull.Value))
             Next
