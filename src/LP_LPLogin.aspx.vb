@@ -23,7 +23,6 @@ Public Class LP_LPLogin
         Session("LPUserCode") = dto.LPN_SLNO
         Session("LPRHCode") = dto.RH_CODE
         Session("LPUserName") = dto.LPC_UserName
-        Session("Pwd") = dto.LPC_password
         Response.Redirect("LPDashboard.aspx")
     End Sub
 End Class

@@ -88,12 +88,17 @@ Public Class LP_LabPortal
             dto.RH_CODE = Me.Session("LPRHCode")
             dto.LPN_SLNO = Me.Session("LPUserCode")
             dto.LPC_password = txtNewPass.Value.Trim
+            If txtOldPass.Value <> _labPortalBll.getCurrentUserData(dto.LPN_SLNO).LPC_password Then
+                _genFn.RunScript(Me, "ShowError('Error','Old password is wrong');", True)
+                Exit Sub
+            End If
             strres = _labPortalBll.SaveNewPassword(dto)
             If strres Then
                 _genFn.RunScript(Me, "ShowError('Info','Password Changed Successfully');", True)
                 lblPassError.InnerText = "Password Changed"
             End If
         Catch ex As Exception
+            _genFn.RunScript(Me, "ShowError('Error','Password Not Changed');", True)
             _genFn.AddToLogFile("Method : " + Reflection.MethodInfo.GetCurrentMethod.Name + " , Exception: " + ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub

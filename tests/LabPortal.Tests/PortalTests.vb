@@ -24,10 +24,10 @@ Public Class PortalTests
     End Sub
 
     ''' <summary>A hospital and a user of it with the password "pw1", as the README adds them.</summary>
-    Private Shared Sub AddUser(ByVal code As String, ByVal userType As String, Optional ByVal dashboard As String = Nothing, Optional ByVal labResult As String = Nothing, Optional ByVal reports As String = Nothing)
+    Private Shared Sub AddUser(ByVal code As String, ByVal userType As String, Optional ByVal dashboard As String = Nothing, Optional ByVal labResult As String = Nothing, Optional ByVal reports As String = Nothing, Optional ByVal name As String = "mary JONES")
         Sql("INSERT INTO RH_HOSPITAL VALUES (@p0, @p1, @p2, NULL) ON CONFLICT (RH_CODE) DO NOTHING", "TH", "Test Hospital", "1 Lab Street")
         Sql("DELETE FROM LP_USER WHERE LPN_SLNO = @p0", code)
-        Sql("INSERT INTO LP_USER VALUES (@p0, 'TH', 'mary JONES', 'pw1', @p1, @p2, @p3, @p4)", code, userType, dashboard, labResult, reports)
+        Sql("INSERT INTO LP_USER VALUES (@p0, 'TH', @p5, 'pw1', @p1, @p2, @p3, @p4)", code, userType, dashboard, labResult, reports, name)
     End Sub
 
     Private Shared Function NewClient(Optional ByVal followRedirects As Boolean = True) As HttpClient
@@ -48,8 +48,8 @@ Public Class PortalTests
     End Function
 
     ''' <summary>A client signed in as a new user of type ADM.</summary>
-    Private Shared Function SignedInClient(ByVal code As String) As HttpClient
-        AddUser(code, "ADM")
+    Private Shared Function SignedInClient(ByVal code As String, Optional ByVal name As String = "mary JONES") As HttpClient
+        AddUser(code, "ADM", name:=name)
         Dim client = NewClient()
         SignIn(client, code, "pw1")
         Return client
@@ -57,12 +57,13 @@ Public Class PortalTests
 
     <Fact>
     Public Sub SignedInUserGetsTheFrame()
-        Dim client = SignedInClient("t-frame")
+        Dim client = SignedInClient("t-frame", "mary & JONES")
         Dim page = client.GetStringAsync(Site & "LPDashboard.aspx").Result
+        Assert.DoesNotContain("'pw1'", page)
         Assert.Contains("<img src=""../Img/ProductLogo.png""", page)
         Assert.Contains(">Test Hospital</font>", page)
         Assert.Contains(">1 Lab Street  </font>", page)
-        Assert.Contains("Mary Jones", page)
+        Assert.Contains("<b>Mary &amp; Jones</b>", page)
         Assert.Contains("<body onload=""ShowCurrentTime();"">", page)
         Assert.Contains("<div id=""divClock""", page)
         Assert.Contains("<h2>Dashboard</h2>", page)
@@ -119,6 +120,9 @@ Public Class PortalTests
     Public Sub ChangedPasswordIsSavedAndTakesOverSignIn()
         Dim client = SignedInClient("t-pass")
         Dim page = PostBack(client, Site & "LPDashboard.aspx", New Dictionary(Of String, String) From {
+            {"__EVENTTARGET", "ctl00$btnSavePass"}, {"ctl00$txtOldPass", "pw3"}, {"ctl00$txtNewPass", "pw2"}, {"ctl00$txtReNewPass", "pw2"}})
+        Assert.Contains("ShowError('Error','Old password is wrong');", page)
+        page = PostBack(client, Site & "LPDashboard.aspx", New Dictionary(Of String, String) From {
             {"__EVENTTARGET", "ctl00$btnSavePass"}, {"ctl00$txtOldPass", "pw1"}, {"ctl00$txtNewPass", "pw2"}, {"ctl00$txtReNewPass", "pw2"}})
         Assert.Contains("ShowError('Info','Password Changed Successfully');", page)
         Assert.Contains(">Password Changed</label>", page)
