@@ -15,7 +15,7 @@ Module Program
         For i = 1 To parts.Length - 1 Step 3
             Dim offset = CInt(parts(i)), size = CInt(parts(i + 1))
             Dim text = parts(i + 2).Replace(vbLf, vbCrLf)
-            ' The padding goes before the piece's last line, out of any script string that the line leaves open.
+            ' The padding goes before the piece's last line, so that what the page writes next follows that line directly.
             Dim cut = text.LastIndexOf(vbLf) + 1
             Dim head = Encoding.UTF8.GetBytes(text.Substring(0, cut)), tail = Encoding.UTF8.GetBytes(text.Substring(cut))
             If offset <> data.Count OrElse head.Length + tail.Length > size Then
